@@ -267,4 +267,43 @@ Module Module1
 
     End Function
 
+    '************************************************************************************************************
+    '************************************************************************************************************
+    ' The program's own registry key. The settings of each form are kept in a subkey of it.
+    Public Const strRegistryKey As String = "HKEY_CURRENT_USER\Software\Telvelia.com\Check Network Connection"
+
+    '************************************************************************************************************
+    '************************************************************************************************************
+    ' A status line in the main window, and the same line appended to the log file.
+    Public Sub WriteToLog(ByVal strText As String)
+        frmMain.TextBox1.Text = frmMain.TextBox1.Text & Now() & " - " & strText & vbCrLf
+        Try
+            System.IO.File.AppendAllText(strLogFileLocation, Now() & " - " & strText & vbCrLf)
+        Catch ex As Exception
+            frmMain.TextBox1.Text = frmMain.TextBox1.Text & Now() & " - Error writing to log file - " & ex.Message & vbCrLf
+        End Try
+    End Sub
+
+    '************************************************************************************************************
+    '************************************************************************************************************
+    ' Every email goes out here: the restored email, the hourly email and the test emails.
+    Public Sub SendEmail(ByVal strMailTo As String, ByVal strMailFrom As String, ByVal strMailSubject As String, ByVal strMailBody As String, ByVal strMailServer As String, ByVal strPort As String, ByVal strUsername As String, ByVal strPassword As String, ByVal strUseWindowsCredentials As String, ByVal blnComputerName As Boolean, ByVal blnIpAddress As Boolean)
+        Try
+            If blnComputerName Then strMailBody = strMailBody & vbCrLf & "Computer name: " & My.Computer.Name
+            If blnIpAddress Then strMailBody = strMailBody & vbCrLf & "IP address: " & GetIpAddress()
+
+            Using smtp As New System.Net.Mail.SmtpClient(strMailServer, Val(strPort))
+                If strUseWindowsCredentials = "True" Then
+                    smtp.UseDefaultCredentials = True
+                Else
+                    smtp.Credentials = New System.Net.NetworkCredential(strUsername, strPassword)
+                End If
+                smtp.Send(strMailFrom, strMailTo, strMailSubject, strMailBody)
+            End Using
+            WriteToLog("Email sent to " & strMailTo)
+        Catch ex As Exception
+            WriteToLog("Email error - " & ex.Message)
+        End Try
+    End Sub
+
 End Module
