@@ -19,4 +19,43 @@ Public Class MainWindowTests
                       End Sub)
     End Sub
 
+    <Fact>
+    Public Sub ValuesSavedByTheFormsAreReadBackAtNextStart()
+        RunOnUiThread(Sub()
+                          ResetSettings()
+                          Dim frmStarted As frmMain = StartMain()
+
+                          WhenDialogOpens(Sub(frmDialog)
+                                              DirectCast(frmDialog, frmPing).txtPing.Text = "127.0.0.1"
+                                              DirectCast(frmDialog, frmPing).chkPingComputer.Checked = True
+                                          End Sub)
+                          frmStarted.PingComputerToolStripMenuItem.PerformClick()
+                          WhenDialogOpens(Sub(frmDialog)
+                                              DirectCast(frmDialog, frmSound).lstSounds.SelectedIndex = 1
+                                              DirectCast(frmDialog, frmSound).chkSound1a.Checked = True
+                                          End Sub)
+                          frmStarted.SoundToolStripMenuItem.PerformClick()
+                          WhenDialogOpens(Sub(frmDialog)
+                                              DirectCast(frmDialog, frmComPort).txtTestMessage2.Text = "ATH"
+                                              DirectCast(frmDialog, frmComPort).chkAddCRLF.Checked = True
+                                          End Sub)
+                          frmStarted.ComPortToolStripMenuItem.PerformClick()
+                          frmStarted.ColorNoNetworkToolStripMenuItem.PerformClick()
+                      End Sub)
+
+        ClearSharedVariables()
+        RunOnUiThread(Sub()
+                          Dim frmStarted As frmMain = StartMain()
+
+                          Assert.Equal("127.0.0.1", strPingComputer)
+                          Assert.True(blnPingComputer)
+                          Assert.Equal("Beep", strSound1)
+                          Assert.Equal("ATH", strCommand2)
+                          Assert.Equal("9600", strBaudRate)
+                          Assert.Equal("Yes", strComPortCRLF)
+                          Assert.True(frmStarted.ColorNoNetworkToolStripMenuItem.Checked)
+                          Assert.Equal("True", strColorNoNetwork)
+                      End Sub)
+    End Sub
+
 End Class

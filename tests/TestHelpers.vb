@@ -29,8 +29,9 @@ Public Module TestHelpers
                                               Next
                                           End Sub)
         thrUi.SetApartmentState(Threading.ApartmentState.STA)
+        thrUi.IsBackground = True
         thrUi.Start()
-        thrUi.Join()
+        If Not thrUi.Join(120000) Then Throw New TimeoutException("The test's window thread did not finish.")
         If exFailure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(exFailure).Throw()
     End Sub
 
@@ -43,11 +44,16 @@ Public Module TestHelpers
         Registry.CurrentUser.DeleteSubKeyTree(strTestKey, False)
         Registry.CurrentUser.DeleteSubKeyTree(strSoundKey, False)
         Registry.SetValue("HKEY_CURRENT_USER\" & strTestKey & "\LogFile", "Name", strLogFile)
+        ClearSharedVariables()
+        Return strLogFile
+    End Function
+
+    ''' <summary>Empties Module1's variables, as a new start of the program finds them.</summary>
+    Public Sub ClearSharedVariables()
         For Each fldShared In GetType(frmMain).Assembly.GetType("CheckNetwork.Module1").GetFields()
             If Not fldShared.IsLiteral Then fldShared.SetValue(Nothing, Nothing)
         Next
-        Return strLogFile
-    End Function
+    End Sub
 
     ''' <summary>Shows the main window as the program starts it, trial check included.</summary>
     Public Function StartMain() As frmMain
