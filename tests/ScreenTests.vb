@@ -84,8 +84,9 @@ Public Class ScreenTests
         Dim rtbHelp As RichTextBox = Nothing
         RunOnUiThread(Sub()
                           ResetSettings()
+                          Dim frmStarted As frmMain = StartMain()
                           WhenDialogOpens(Sub(frmDialog) rtbHelp = DirectCast(frmDialog, frmHelp).RichTextBox1)
-                          StartMain().ViewHelpToolStripMenuItem.PerformClick()
+                          frmStarted.ViewHelpToolStripMenuItem.PerformClick()
                           Assert.Contains("checked every 60 seconds", rtbHelp.Text)
                           Assert.Contains("autostart", rtbHelp.Text)
                           Assert.True(rtbHelp.ReadOnly)
@@ -97,11 +98,12 @@ Public Class ScreenTests
         Dim blnEnabled As Boolean
         RunOnUiThread(Sub()
                           ResetSettings()
+                          Dim frmStarted As frmMain = StartMain()
                           WhenDialogOpens(Sub(frmDialog)
                                               DirectCast(frmDialog, frmRegisterNow).btnRegistrationCode.PerformClick()
                                               blnEnabled = DirectCast(frmDialog, frmRegisterNow).btnRegistrationCode.Enabled
                                           End Sub)
-                          StartMain().RegisterToolStripMenuItem.PerformClick()
+                          frmStarted.RegisterToolStripMenuItem.PerformClick()
                       End Sub)
         Assert.True(blnEnabled)
     End Sub
